@@ -18,6 +18,11 @@ Module utils
 
     Public config As _config
 
+    Sub Main()
+        loadConfig()
+        Application.Run(New frmConfig)
+    End Sub
+
     Public Function currentDir() As String
         Return Application.StartupPath
     End Function
