@@ -54,7 +54,7 @@ Module utils
                 config.IP = "127.0.0.1"
                 config.port = "9393"
             End If
-            Return True
+            Return Regex.IsMatch(address, regexPattern)
         Catch ex As Exception
             Return False
         End Try
