@@ -35,7 +35,7 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub OKSavesTheTypedAddressAndAnEmptyPortThrows()
+    Public Sub OKSavesTheTypedAddressAndKeepsTheDialogForABadPort()
         Dim frm = start()
         frm.txtConfigIPName.Text = "10.0.0.5"
         frm.txtConfigPort.Text = "8080"
@@ -50,9 +50,11 @@ Public Class ProgramTests
         Dim before = File.ReadAllText(cfgFile)
         frm = start()
         frm.txtConfigIPName.Text = "10.0.0.6"
-        frm.txtConfigPort.Text = ""
-        Assert.ThrowsAny(Of InvalidCastException)(Sub() frm.btnOK.PerformClick())
+        frm.txtConfigPort.Text = "ab"
+        frm.btnOK.PerformClick()
+        Assert.False(frm.IsDisposed)
         Assert.Equal(before, File.ReadAllText(cfgFile))
+        Assert.Equal("10.0.0.5", utils.config.IP)
         frm.Close()
     End Sub
 

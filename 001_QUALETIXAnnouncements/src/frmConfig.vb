@@ -4,10 +4,15 @@ Public Class frmConfig
     End Sub
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
+        ' The port field is an Integer: empty or non-numeric text keeps the dialog open to correct it.
+        Dim port As Integer
+        If Not Integer.TryParse(Me.txtConfigPort.Text, port) Then
+            Me.txtConfigPort.Focus()
+            Me.txtConfigPort.SelectAll()
+            Return
+        End If
         utils.config.IP = Me.txtConfigIPName.Text
-        ' The port field is an Integer, so empty or non-numeric text throws here and nothing gets
-        ' saved.
-        utils.config.port = Me.txtConfigPort.Text
+        utils.config.port = port
         utils.saveConfig(utils.config)
         ' Reload so the shared config matches what the file now holds.
         utils.loadConfig()
