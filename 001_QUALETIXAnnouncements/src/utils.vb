@@ -39,11 +39,11 @@ Module utils
                 config.port = CType(xml.Element("config").Element("server").Element("port"), Integer)
             Else
                 config.IP = "127.0.0.1"
-                config.port = "9393"
+                config.port = 9393
             End If
         Catch ex As Exception
             config.IP = "127.0.0.1"
-            config.port = "9393"
+            config.port = 9393
         End Try
     End Sub
 
@@ -52,7 +52,7 @@ Module utils
             Dim regexPattern As String = "^(([0-9]|[1-9][0-9]|1[0-9]{2}|2[0-4][0-9]|25[0-4])\.){3}([0-9]|[1-9][0-9]|1[0-9]{2}|2[0-4][0-9]|25[0-4]):[0-9]{4}$"
             If (IsNothing(address) Or address = "") Then
                 config.IP = "127.0.0.1"
-                config.port = "9393"
+                config.port = 9393
             End If
             Return Regex.IsMatch(address, regexPattern)
         Catch ex As Exception
